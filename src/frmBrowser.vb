@@ -290,7 +290,7 @@ Public Class frmBrowser
         For Each myTreeNode As Object In Me.tv.Nodes
             ' Late-bound members of Object, which compile only with Option Strict Off. Selecting
             ' the system drive also fires AfterSelect.
-            If myTreeNode.Text = Path.GetPathRoot(Environment.SystemDirectory) Then
+            If myTreeNode.Text = Path.GetPathRoot(Environment.SystemDirectory & Path.DirectorySeparatorChar) Then
                 Me.tv.SelectedNode = myTreeNode
                 myTreeNode.Expand()
             End If

@@ -41,7 +41,7 @@ Public Module Ui
                             err = ex
                         End Try
                     End Sub)
-        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
     ''' <summary>The next form of type T that opens is handed to handler.</summary>
@@ -61,7 +61,12 @@ Public Module Ui
             If index >= 0 Then
                 Dim handler As Action(Of Form) = answers(index).Value
                 answers.RemoveAt(index)
-                handler(f)
+                Try
+                    handler(f)
+                Catch ex As Exception
+                    Messages.Add("Answer failed: " & ex.ToString())
+                    f.Close()
+                End Try
             End If
         Next
     End Sub

@@ -383,7 +383,8 @@ Namespace Janus.Windows.GridEX
             dirty = False
             filling = True
             Dim current As GridEXRow = If(recordsView.CurrentCell Is Nothing OrElse recordsView.CurrentCell.RowIndex >= shownRows.Count, Nothing, shownRows(recordsView.CurrentCell.RowIndex))
-            For Each v As DataGridView In {recordsView, filterView, totalView}
+            Dim newFilterRow As Boolean = filterView.Columns.Count <> RootTable.Columns.Count OrElse filters.Count = 0
+            For Each v As DataGridView In If(newFilterRow, {recordsView, filterView, totalView}, {recordsView, totalView})
                 v.Rows.Clear()
                 v.Columns.Clear()
             Next
@@ -391,7 +392,8 @@ Namespace Janus.Windows.GridEX
                 Dim c As DataGridViewColumn = If(col.IsSelector, New DataGridViewCheckBoxColumn(), CType(New DataGridViewTextBoxColumn(), DataGridViewColumn))
                 c.HeaderCell.Style.Alignment = Align(col.HeaderAlignment)
                 recordsView.Columns.Add(Shown(c, col))
-                filterView.Columns.Add(Shown(New DataGridViewTextBoxColumn With {.ReadOnly = col.IsSelector}, col))
+                If newFilterRow Then filterView.Columns.Add(New DataGridViewTextBoxColumn With {.ReadOnly = col.IsSelector})
+                Shown(filterView.Columns(RootTable.Columns.IndexOf(col)), col)
                 totalView.Columns.Add(Shown(New DataGridViewTextBoxColumn, col))
             Next
 
@@ -414,7 +416,7 @@ Namespace Janus.Windows.GridEX
                 If r.RowType = RowType.GroupHeader Then cells = New Object(cells.Length - 1) {}
                 recordsView.Rows(recordsView.Rows.Add(cells)).Tag = r
             Next
-            filterView.Rows.Add((From col As GridEXColumn In RootTable.Columns Select CObj(If(filters.ContainsKey(col.Key), filters(col.Key), ""))).ToArray())
+            If newFilterRow Then filterView.Rows.Add()
             totalView.Rows.Add((From col As GridEXColumn In RootTable.Columns Select CObj(Total(col, col.AggregateFunction, passing))).ToArray())
 
             Dim index As Integer = shownRows.IndexOf(current)
@@ -494,13 +496,8 @@ Namespace Janus.Windows.GridEX
         Private Sub SetFilter(key As String, text As String)
             If If(filters.ContainsKey(key), filters(key), "") = If(text, "") Then Return
             filters(key) = If(text, "")
-            Dim editing As Control = filterView.EditingControl
-            Dim caret As Integer = If(TypeOf editing Is TextBox, CType(editing, TextBox).SelectionStart, 0)
-            Dim column As Integer = filterView.CurrentCell.ColumnIndex
             Changed()
             EnsureView()
-            filterView.CurrentCell = filterView.Rows(0).Cells(column)
-            If editing IsNot Nothing AndAlso filterView.BeginEdit(False) AndAlso TypeOf filterView.EditingControl Is TextBox Then CType(filterView.EditingControl, TextBox).SelectionStart = caret
         End Sub
 
         Private Sub view_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
