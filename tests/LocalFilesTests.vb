@@ -20,8 +20,9 @@ Public Class LocalFilesTests
 
     ''' <summary>Opens the main window and loads path through Archivos locales.</summary>
     Public Shared Function LoadLocal(path As String) As frmMain
-        Dim frm As frmMain = MainForm()
+        Dim frm As frmMain = Nothing
         Run(Sub()
+                frm = MainForm()
                 frm.Show()
                 Application.DoEvents()
                 Answer(Of frmBrowser)(Sub(b) Pick(b, path))
@@ -92,8 +93,8 @@ Public Class LocalFilesTests
 
     <Fact>
     Public Sub LocalCancel_LeavesEmptyGrid()
-        Dim frm As frmMain = MainForm()
         Run(Sub()
+                Dim frm As frmMain = MainForm()
                 frm.Show()
                 Answer(Of frmBrowser)(Sub(b) b.btnCancel.PerformClick())
                 frm.btnLocal.PerformClick()

@@ -82,8 +82,11 @@ Public Module Ui
             values(settings(i)) = settings(i + 1)
         Next
         For Each pair As KeyValuePair(Of String, String) In values
-            cfg.AppSettings.Settings.Remove(pair.Key)
-            cfg.AppSettings.Settings.Add(pair.Key, pair.Value)
+            If cfg.AppSettings.Settings(pair.Key) Is Nothing Then
+                cfg.AppSettings.Settings.Add(pair.Key, pair.Value)
+            Else
+                cfg.AppSettings.Settings(pair.Key).Value = pair.Value
+            End If
         Next
         cfg.Save(ConfigurationSaveMode.Modified)
     End Sub

@@ -46,6 +46,7 @@ Namespace Bytescout.BarCode
             End Try
             Dim modules As Integer = code.Matrix.Width
             Dim bmp As New Bitmap((modules + 8) * 4, (modules + 8) * 4)
+            bmp.SetResolution(96, 96)
             Using g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
                 For y As Integer = 0 To modules - 1
