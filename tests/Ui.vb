@@ -8,7 +8,7 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private host As Control
-    Private ReadOnly answers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly answers As New List(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Public ReadOnly Messages As New List(Of String)
 
     Private Sub Start()
@@ -34,19 +34,28 @@ Public Module Ui
             If host Is Nothing Then Start()
         End SyncLock
         Dim err As Exception = Nothing
-        host.Invoke(Sub()
-                        Try
-                            action()
-                        Catch ex As Exception
-                            err = ex
-                        End Try
-                    End Sub)
+        Dim done As New ManualResetEventSlim()
+        host.BeginInvoke(Sub()
+                             Try
+                                 action()
+                             Catch ex As Exception
+                                 err = ex
+                             Finally
+                                 done.Set()
+                             End Try
+                         End Sub)
+        If Not done.Wait(120000) Then Throw New TimeoutException("The UI thread is still busy: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name)))
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
     ''' <summary>The next form of type T that opens is handed to handler.</summary>
     Public Sub Answer(Of T As Form)(handler As Action(Of T))
-        answers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(CType(f, T))))
+        Answer(Function(f) TypeOf f Is T, Sub(f) handler(CType(f, T)))
+    End Sub
+
+    ''' <summary>The next form that opens and matches is handed to handler.</summary>
+    Public Sub Answer(matches As Func(Of Form, Boolean), handler As Action(Of Form))
+        answers.Add(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(matches, handler))
     End Sub
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
@@ -57,16 +66,19 @@ Public Module Ui
                 f.Close()
                 Continue For
             End If
-            Dim index As Integer = answers.FindIndex(Function(a) a.Key.IsInstanceOfType(f))
+            Dim index As Integer = answers.FindIndex(Function(a) a.Key(f))
             If index >= 0 Then
                 Dim handler As Action(Of Form) = answers(index).Value
                 answers.RemoveAt(index)
-                Try
-                    handler(f)
-                Catch ex As Exception
-                    Messages.Add("Answer failed: " & ex.ToString())
-                    f.Close()
-                End Try
+                ' Run after this tick, so that dialogs the handler opens are answered too.
+                host.BeginInvoke(Sub()
+                                     Try
+                                         handler(f)
+                                     Catch ex As Exception
+                                         Messages.Add("Answer failed: " & ex.ToString())
+                                         f.Close()
+                                     End Try
+                                 End Sub)
             End If
         Next
     End Sub
