@@ -32,7 +32,7 @@ Module Servicio
         Console.WriteLine("ConexionRemota: listening on " & listener.LocalEndpoint.ToString() & ", invoices in " & folder)
         Do
             Dim client As TcpClient = listener.AcceptTcpClient()
-            Threading.ThreadPool.QueueUserWorkItem(Sub() Serve(client, certificate))
+            Call New Threading.Thread(Sub() Serve(client, certificate)) With {.IsBackground = True}.Start()
         Loop
     End Sub
 
