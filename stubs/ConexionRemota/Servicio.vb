@@ -64,8 +64,8 @@ Module Servicio
                         answer = Envelope("<s:Fault><faultcode>s:Client</faultcode><faultstring>" & System.Security.SecurityElement.Escape(ex.Message) & "</faultstring></s:Fault>")
                     End Try
                     Dim bytes As Byte() = Encoding.UTF8.GetBytes(answer)
-                    Write(ssl, "HTTP/1.1 " & status & vbCrLf & "Content-Type: text/xml; charset=utf-8" & vbCrLf & "Content-Length: " & bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
-                    ssl.Write(bytes, 0, bytes.Length)
+                    Write(ssl, "HTTP/1.1 " & status & vbCrLf & "Content-Type: text/xml; charset=utf-8" & vbCrLf & "Content-Length: " & bytes.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & answer)
+                    Console.WriteLine("ConexionRemota: " & headers("SOAPAction") & " " & status)
                 End If
             End Using
         Catch ex As Exception
@@ -86,7 +86,7 @@ Module Servicio
     End Function
 
     Private Sub Write(stream As Stream, text As String)
-        Dim bytes As Byte() = Encoding.ASCII.GetBytes(text)
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(text)
         stream.Write(bytes, 0, bytes.Length)
     End Sub
 
