@@ -65,7 +65,7 @@ Public Class LocalFilesTests
                 Assert.Equal("01 - Efectivo", g.CurrentRow.Cells("FormaPago").Text)
                 Assert.Empty(g.GetCheckedRows())
                 Assert.False(frm.btnPrint.Enabled)
-                Dim totals As DataGridView = g.Controls.OfType(Of DataGridView)().First(Function(v) v.Dock = DockStyle.Bottom)
+                Dim totals As DataGridView = CType(g.Controls.Find("TotalRow", True).Single(), DataGridView)
                 Assert.Equal("4,060.75", totals.Rows(0).Cells("Total").Value)
                 Assert.Equal("3", totals.Rows(0).Cells("Archivo").Value)
                 g.Row = Enumerable.Range(0, 3).First(Function(i)
@@ -107,7 +107,7 @@ Public Class LocalFilesTests
     Public Sub XmlView_EnterOrDoubleClickShowsXmlAndWordWrapToggles()
         Dim frm As frmMain = LoadLocal(Folder())
         Run(Sub()
-                Dim records As DataGridView = frm.grid.Controls.OfType(Of DataGridView)().First(Function(v) v.Dock = DockStyle.Fill)
+                Dim records As DataGridView = CType(frm.grid.Controls.Find("Records", True).Single(), DataGridView)
                 frm.grid.Row = 0
                 Dim enter As Message = Message.Create(records.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
                 records.PreProcessMessage(enter)
@@ -133,7 +133,7 @@ Public Class LocalFilesTests
         Dim frm As frmMain = LoadLocal(Folder())
         Run(Sub()
                 Dim g As GridEX = frm.grid
-                Dim box As Panel = g.Controls.OfType(Of Panel)().Single()
+                Dim box As Control = g.Controls.Find("GroupByBox", True).Single()
                 Dim drop As New DragEventArgs(New DataObject("EmisorRFC"), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)
                 GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {drop})
                 Assert.Equal(2, g.RowCount)
@@ -144,7 +144,7 @@ Public Class LocalFilesTests
                 frm.chkExpand.Checked = False
                 Assert.Equal(2, g.RowCount)
 
-                Dim filterRow As DataGridView = g.Controls.OfType(Of DataGridView)().First(Function(v) v.Dock = DockStyle.Top)
+                Dim filterRow As DataGridView = CType(g.Controls.Find("FilterRow", True).Single(), DataGridView)
                 filterRow.Rows(0).Cells("Total").Value = "2,3"
                 frm.chkExpand.Checked = True
                 Assert.Equal(2, g.RowCount)

@@ -51,7 +51,7 @@ Public Class TicketTests
                 frm.btnPrint.Enabled = True
                 frm.btnPrint.PerformClick()
                 Assert.Contains("Debes seleccionar al menos un archivo.", Messages.Single())
-                Dim records As DataGridView = frm.grid.Controls.OfType(Of DataGridView)().First(Function(v) v.Dock = DockStyle.Fill)
+                Dim records As DataGridView = CType(frm.grid.Controls.Find("Records", True).Single(), DataGridView)
                 For row As Integer = 0 To 1
                     GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(records, {New DataGridViewCellEventArgs(0, row)})
                 Next

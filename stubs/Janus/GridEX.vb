@@ -149,8 +149,10 @@ Namespace Janus.Windows.GridEX
         Public Event RowCheckStateChanged(sender As Object, e As RowCheckStateChangeEventArgs)
 
         Private ReadOnly recordsView As New RecordView(Me)
-        Private ReadOnly filterView As DataGridView = LineView(DockStyle.Top)
-        Private ReadOnly totalView As DataGridView = LineView(DockStyle.Bottom)
+        Private ReadOnly filterView As DataGridView = LineView("FilterRow")
+        Private ReadOnly totalView As DataGridView = LineView("TotalRow")
+        Private ReadOnly filterStrip As Panel = LineStrip(filterView, DockStyle.Top)
+        Private ReadOnly totalStrip As Panel = LineStrip(totalView, DockStyle.Bottom)
         Private ReadOnly groupBox As New GroupByBox(Me)
         Private records As New List(Of GridEXRow)
         Private ReadOnly shownRows As New List(Of GridEXRow)
@@ -167,20 +169,31 @@ Namespace Janus.Windows.GridEX
 
         Public Sub New()
             Controls.Add(recordsView)
-            Controls.Add(totalView)
-            Controls.Add(filterView)
+            Controls.Add(totalStrip)
+            Controls.Add(filterStrip)
             Controls.Add(groupBox)
             filterView.ReadOnly = False
             AddHandler filterView.CellValueChanged, AddressOf filterView_CellValueChanged
             AddHandler filterView.EditingControlShowing, Sub(s, e) AddHandler e.Control.TextChanged, AddressOf filterText_Changed
             AddHandler recordsView.ColumnWidthChanged, AddressOf view_ColumnWidthChanged
-            AddHandler recordsView.Scroll, Sub(s, e) SyncScroll()
         End Sub
 
-        Private Shared Function LineView(dock As DockStyle) As DataGridView
-            Return New DataGridView With {.Dock = dock, .ColumnHeadersVisible = False, .AllowUserToAddRows = False,
+        Private Shared Function LineView(name As String) As DataGridView
+            Dim v As New DataGridView With {.Name = name, .RowHeadersVisible = False, .ColumnHeadersVisible = False, .AllowUserToAddRows = False,
                 .AllowUserToDeleteRows = False, .AllowUserToResizeRows = False, .ReadOnly = True,
                 .ScrollBars = Global.System.Windows.Forms.ScrollBars.None, .Height = 24, .BackgroundColor = SystemColors.Window}
+            v.DefaultCellStyle.SelectionBackColor = SystemColors.Window
+            v.DefaultCellStyle.SelectionForeColor = SystemColors.WindowText
+            Return v
+        End Function
+
+        ''' <summary>A line under the headers or at the bottom, scrolled with the records' columns.</summary>
+        Private Function LineStrip(v As DataGridView, dock As DockStyle) As Panel
+            Dim clip As New Panel With {.Dock = DockStyle.Fill}
+            clip.Controls.Add(v)
+            Dim strip As New Panel With {.Dock = dock, .Height = v.Height, .Padding = New Padding(recordsView.RowHeadersWidth, 0, 0, 0), .BackColor = SystemColors.Control}
+            strip.Controls.Add(clip)
+            Return strip
         End Function
 
         Public ReadOnly Property RootTable As GridEXTable
@@ -216,7 +229,7 @@ Namespace Janus.Windows.GridEX
             End Get
             Set(value As FilterMode)
                 filterModeValue = value
-                filterView.Visible = value = FilterMode.Manual
+                filterStrip.Visible = value = FilterMode.Manual
             End Set
         End Property
 
@@ -227,7 +240,7 @@ Namespace Janus.Windows.GridEX
             End Get
             Set(value As InheritableBoolean)
                 totalRowValue = value
-                totalView.Visible = value = InheritableBoolean.True
+                totalStrip.Visible = value = InheritableBoolean.True
             End Set
         End Property
 
@@ -508,8 +521,18 @@ Namespace Janus.Windows.GridEX
         End Sub
 
         Private Sub SyncScroll()
-            filterView.HorizontalScrollingOffset = recordsView.HorizontalScrollingOffset
-            totalView.HorizontalScrollingOffset = recordsView.HorizontalScrollingOffset
+            Dim shown As List(Of DataGridViewColumn) = recordsView.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).ToList()
+            Dim width As Integer = shown.Sum(Function(c) c.Width) + 2
+            ' The records scroll by whole columns: the first one shown is the one the offset falls in.
+            Dim offset As Integer = 0
+            For Each c As DataGridViewColumn In shown
+                If offset + c.Width > recordsView.HorizontalScrollingOffset Then Exit For
+                offset += c.Width
+            Next
+            For Each v As DataGridView In {filterView, totalView}
+                If v.Left <> -offset Then v.Left = -offset
+                If v.Width <> width Then v.Width = width
+            Next
         End Sub
 
         Private Sub ToggleGroup(header As GridEXRow)
@@ -527,6 +550,7 @@ Namespace Janus.Windows.GridEX
 
             Public Sub New(owner As GridEX)
                 Me.owner = owner
+                Name = "Records"
                 Dock = DockStyle.Fill
                 [ReadOnly] = True
                 AllowUserToAddRows = False
@@ -535,6 +559,11 @@ Namespace Janus.Windows.GridEX
                 SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 MultiSelect = False
                 BackgroundColor = SystemColors.Window
+            End Sub
+
+            Protected Overrides Sub OnPaint(e As PaintEventArgs)
+                MyBase.OnPaint(e)
+                owner.SyncScroll()
             End Sub
 
             Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
@@ -627,6 +656,7 @@ Namespace Janus.Windows.GridEX
 
             Public Sub New(owner As GridEX)
                 Me.owner = owner
+                Name = "GroupByBox"
                 AllowDrop = True
                 Dock = DockStyle.Top
                 Height = 30
