@@ -173,6 +173,7 @@ Namespace Janus.Windows.GridEX
             Controls.Add(filterStrip)
             Controls.Add(groupBox)
             filterView.ReadOnly = False
+            filterView.EditMode = DataGridViewEditMode.EditOnEnter
             AddHandler filterView.CellValueChanged, AddressOf filterView_CellValueChanged
             AddHandler filterView.EditingControlShowing, Sub(s, e) AddHandler e.Control.TextChanged, AddressOf filterText_Changed
             AddHandler recordsView.ColumnWidthChanged, AddressOf view_ColumnWidthChanged
@@ -602,10 +603,11 @@ Namespace Janus.Windows.GridEX
                 If e.RowIndex >= 0 Then owner.OnDoubleClick(EventArgs.Empty)
             End Sub
 
-            Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
-                MyBase.OnCellMouseDown(e)
-                If e.RowIndex = -1 AndAlso e.ColumnIndex >= 0 AndAlso e.Button = MouseButtons.Left AndAlso owner.RootTable.Columns(e.ColumnIndex).AllowDrag Then
-                    owner.dragKey = Columns(e.ColumnIndex).Name
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                MyBase.OnMouseDown(e)
+                Dim hit As HitTestInfo = HitTest(e.X, e.Y)
+                If hit.Type = DataGridViewHitTestType.ColumnHeader AndAlso e.Button = MouseButtons.Left AndAlso owner.RootTable.Columns(hit.ColumnIndex).AllowDrag Then
+                    owner.dragKey = Columns(hit.ColumnIndex).Name
                     owner.dragStart = Control.MousePosition
                 End If
             End Sub
