@@ -25,6 +25,20 @@ Public Class TicketTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>The amount in words on the ticket: each rule of the Spanish spelling.</summary>
+    <Theory>
+    <InlineData("100", "CIEN PESOS, 00/100 MXN")>
+    <InlineData("105.5", "CIENTO CINCO PESOS, 50/100 MXN")>
+    <InlineData("45.999", "CUARENTA Y CINCO PESOS, 99/100 MXN")>
+    <InlineData("21000", "VEINTIUN MIL PESOS, 00/100 MXN")>
+    <InlineData("1250000.75", "UN MILLON DOSCIENTOS CINCUENTA MIL PESOS, 75/100 MXN")>
+    <InlineData("3000000000", "TRES MIL MILLONES PESOS, 00/100 MXN")>
+    <InlineData("1.10", "UN PESO, 10/100 MXN")>
+    <InlineData("0.40", "CERO PESOS, 40/100 MXN")>
+    Public Sub Number2WordsSPA_SpellsEachRule(amount As String, words As String)
+        Assert.Equal(words, Com.Number2WordsSPA(amount, "MXN"))
+    End Sub
+
     Private Shared Function Decode(img As Image) As String
         Dim reader As New BarcodeReader()
         reader.Options.TryHarder = True
