@@ -48,31 +48,23 @@ Public Class LocalFilesTests
         Run(Sub()
                 Dim g As GridEX = frm.grid
                 Assert.Equal(3, g.RowCount)
-                Dim uuids As New List(Of String)
+                Dim byUuid As New Dictionary(Of String, GridEXRow)
                 For i As Integer = 0 To 2
                     g.Row = i
-                    uuids.Add(g.CurrentRow.Cells("UUID").Text)
+                    byUuid(g.CurrentRow.Cells("UUID").Text) = g.CurrentRow
                 Next
-                uuids.Sort()
-                Assert.Equal({"11111111-1111-1111-1111-111111111111", "22222222-2222-2222-2222-222222222222", "33333333-3333-3333-3333-333333333333"}, uuids)
-                g.Row = Enumerable.Range(0, 3).First(Function(i)
-                                                         g.Row = i
-                                                         Return g.CurrentRow.Cells("UUID").Text.StartsWith("2")
-                                                     End Function)
-                Assert.Equal("2,320.50", g.CurrentRow.Cells("Total").Text)
-                Assert.Equal("02/03/2018", g.CurrentRow.Cells("Fecha").Text)
-                Assert.Equal("BBB010101BBB", g.CurrentRow.Cells("EmisorRFC").Text)
-                Assert.Equal("01 - Efectivo", g.CurrentRow.Cells("FormaPago").Text)
+                Assert.Equal({"11111111-1111-1111-1111-111111111111", "22222222-2222-2222-2222-222222222222", "33333333-3333-3333-3333-333333333333"}, byUuid.Keys.OrderBy(Function(k) k))
+                Dim b As GridEXRow = byUuid("22222222-2222-2222-2222-222222222222")
+                Assert.Equal("2,320.50", b.Cells("Total").Text)
+                Assert.Equal("02/03/2018", b.Cells("Fecha").Text)
+                Assert.Equal("BBB010101BBB", b.Cells("EmisorRFC").Text)
+                Assert.Equal("01 - Efectivo", b.Cells("FormaPago").Text)
+                Assert.Equal("ZZ", byUuid("33333333-3333-3333-3333-333333333333").Cells("FormaPago").Text)
                 Assert.Empty(g.GetCheckedRows())
                 Assert.False(frm.btnPrint.Enabled)
                 Dim totals As DataGridView = CType(g.Controls.Find("TotalRow", True).Single(), DataGridView)
                 Assert.Equal("4,060.75", totals.Rows(0).Cells("Total").Value)
                 Assert.Equal("3", totals.Rows(0).Cells("Archivo").Value)
-                g.Row = Enumerable.Range(0, 3).First(Function(i)
-                                                         g.Row = i
-                                                         Return g.CurrentRow.Cells("UUID").Text.StartsWith("3")
-                                                     End Function)
-                Assert.Equal("ZZ", g.CurrentRow.Cells("FormaPago").Text)
             End Sub)
         Assert.Empty(Messages)
     End Sub

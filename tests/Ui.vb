@@ -119,13 +119,4 @@ Public Module Ui
         Messages.Clear()
         answers.Clear()
     End Sub
-
-    ''' <summary>Lets the UI thread handle what is queued, such as timers, for ms milliseconds.</summary>
-    Public Sub Pump(ms As Integer)
-        Dim sw As Stopwatch = Stopwatch.StartNew()
-        While sw.ElapsedMilliseconds < ms
-            Run(Sub() Application.DoEvents())
-            Thread.Sleep(20)
-        End While
-    End Sub
 End Module

@@ -119,7 +119,7 @@ Namespace Janus.Windows.GridEX
     Public Class GridEXRow
         Friend ReadOnly Data As DataRow
         Friend IsChecked As Boolean
-        Friend GroupText As String
+        Friend GroupKey As String
         Friend GroupRecords As List(Of GridEXRow)
         Private ReadOnly owner As GridEX
 
@@ -367,8 +367,8 @@ Namespace Janus.Windows.GridEX
         ''' <summary>The filter-passing records in the order shown, collapsed groups included.</summary>
         Friend Function ShownRecords() As List(Of GridEXRow)
             EnsureView()
-            Dim result As New List(Of GridEXRow)
             If groupColumn Is Nothing Then Return shownRows.ToList()
+            Dim result As New List(Of GridEXRow)
             For Each header As GridEXRow In shownRows.Where(Function(r) r.RowType = RowType.GroupHeader)
                 result.AddRange(header.GroupRecords)
             Next
@@ -417,8 +417,7 @@ Namespace Janus.Windows.GridEX
                 shownRows.AddRange(passing)
             Else
                 For Each g As IGrouping(Of String, GridEXRow) In passing.GroupBy(Function(r) r.Cells(groupColumn.Key).Text).OrderBy(Function(x) SortKey(x.First().Data(groupColumn.Key)))
-                    Dim header As New GridEXRow(Me, Nothing) With {.GroupRecords = g.ToList()}
-                    header.GroupText = groupColumn.Key & ": " & g.Key & HeaderTotals(header.GroupRecords)
+                    Dim header As New GridEXRow(Me, Nothing) With {.GroupKey = g.Key, .GroupRecords = g.ToList()}
                     If Not expanded.ContainsKey(g.Key) Then expanded(g.Key) = expandNewGroups
                     shownRows.Add(header)
                     If expanded(g.Key) Then shownRows.AddRange(header.GroupRecords)
@@ -523,7 +522,7 @@ Namespace Janus.Windows.GridEX
 
         Private Sub SyncScroll()
             Dim shown As List(Of DataGridViewColumn) = recordsView.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).ToList()
-            Dim width As Integer = shown.Sum(Function(c) c.Width) + 2
+            Dim width As Integer = If(shown.Count = 0, 0, shown.Sum(Function(c) c.Width) + 2)
             ' The records scroll by whole columns: the first one shown is the one the offset falls in.
             Dim offset As Integer = 0
             For Each c As DataGridViewColumn In shown
@@ -537,8 +536,7 @@ Namespace Janus.Windows.GridEX
         End Sub
 
         Private Sub ToggleGroup(header As GridEXRow)
-            Dim key As String = header.GroupRecords.First().Cells(groupColumn.Key).Text
-            expanded(key) = Not expanded(key)
+            expanded(header.GroupKey) = Not expanded(header.GroupKey)
             Changed()
             EnsureView()
         End Sub
@@ -635,9 +633,9 @@ Namespace Janus.Windows.GridEX
                 Dim bounds As New Rectangle(left, e.RowBounds.Top, e.RowBounds.Right - left, e.RowBounds.Height - 1)
                 Dim selected As Boolean = (e.State And DataGridViewElementStates.Selected) <> 0
                 e.Graphics.FillRectangle(If(selected, SystemBrushes.Highlight, Brushes.Gainsboro), bounds)
-                Dim sign As String = If(owner.expanded(r.GroupRecords.First().Cells(owner.groupColumn.Key).Text), "[-] ", "[+] ")
+                Dim text As String = If(owner.expanded(r.GroupKey), "[-] ", "[+] ") & owner.groupColumn.Key & ": " & r.GroupKey & owner.HeaderTotals(r.GroupRecords)
                 Using bold As New Font(Font, FontStyle.Bold)
-                    TextRenderer.DrawText(e.Graphics, sign & r.GroupText, bold, bounds, If(selected, SystemColors.HighlightText, Color.Black), TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
+                    TextRenderer.DrawText(e.Graphics, text, bold, bounds, If(selected, SystemColors.HighlightText, Color.Black), TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
                 End Using
             End Sub
         End Class
