@@ -275,6 +275,7 @@ Namespace Janus.Windows.GridEX
             expanded.Clear()
             filters.Clear()
             Changed()
+            groupBox.Invalidate()
         End Sub
 
         Public Sub AutoSizeColumns()
@@ -397,6 +398,7 @@ Namespace Janus.Windows.GridEX
             dirty = False
             filling = True
             Dim current As GridEXRow = If(recordsView.CurrentCell Is Nothing OrElse recordsView.CurrentCell.RowIndex >= shownRows.Count, Nothing, shownRows(recordsView.CurrentCell.RowIndex))
+            Dim offset As Integer = recordsView.HorizontalScrollingOffset
             Dim newFilterRow As Boolean = filterView.Columns.Count <> RootTable.Columns.Count OrElse filters.Count = 0
             For Each v As DataGridView In If(newFilterRow, {recordsView, filterView, totalView}, {recordsView, totalView})
                 v.Rows.Clear()
@@ -432,6 +434,7 @@ Namespace Janus.Windows.GridEX
             If newFilterRow Then filterView.Rows.Add()
             totalView.Rows.Add((From col As GridEXColumn In RootTable.Columns Select CObj(Total(col, col.AggregateFunction, passing))).ToArray())
 
+            recordsView.ScrollColumns(offset)
             Dim index As Integer = shownRows.IndexOf(current)
             If index < 0 AndAlso shownRows.Count > 0 Then index = 0
             If index >= 0 Then recordsView.CurrentCell = recordsView.Rows(index).Cells(FirstShownColumn())
@@ -481,9 +484,12 @@ Namespace Janus.Windows.GridEX
             Return DataGridViewContentAlignment.MiddleLeft
         End Function
 
+        ''' <summary>The first column in view, past those scrolled out of it.</summary>
         Private Function FirstShownColumn() As Integer
-            For Each col As GridEXColumn In RootTable.Columns
-                If col.Visible Then Return RootTable.Columns.IndexOf(col)
+            Dim right As Integer = 0
+            For Each col As GridEXColumn In RootTable.Columns.Where(Function(c) c.Visible)
+                right += col.Width
+                If right > recordsView.HorizontalScrollingOffset Then Return RootTable.Columns.IndexOf(col)
             Next
             Return 0
         End Function
@@ -563,6 +569,13 @@ Namespace Janus.Windows.GridEX
             Protected Overrides Sub OnPaint(e As PaintEventArgs)
                 MyBase.OnPaint(e)
                 owner.SyncScroll()
+            End Sub
+
+            ''' <summary>Scrolls the columns to offset pixels, as a move of the scroll bar does (under Mono,
+            ''' setting HorizontalScrollingOffset doesn't scroll).</summary>
+            Friend Sub ScrollColumns(offset As Integer)
+                HorizontalScrollBar.Value = Math.Min(offset, Math.Max(0, HorizontalScrollBar.Maximum - HorizontalScrollBar.LargeChange + 1))
+                GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(HorizontalScrollBar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, HorizontalScrollBar.Value)})
             End Sub
 
             Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
