@@ -530,11 +530,8 @@ Namespace Janus.Windows.GridEX
             Dim shown As List(Of DataGridViewColumn) = recordsView.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).ToList()
             Dim width As Integer = If(shown.Count = 0, 0, shown.Sum(Function(c) c.Width) + 2)
             ' The records scroll by whole columns: the first one shown is the one the offset falls in.
-            Dim offset As Integer = 0
-            For Each c As DataGridViewColumn In shown
-                If offset + c.Width > recordsView.HorizontalScrollingOffset Then Exit For
-                offset += c.Width
-            Next
+            Dim first As Integer = If(shown.Count = 0, 0, FirstShownColumn())
+            Dim offset As Integer = shown.TakeWhile(Function(c) c.Index <> first).Sum(Function(c) c.Width)
             For Each v As DataGridView In {filterView, totalView}
                 If v.Left <> -offset Then v.Left = -offset
                 If v.Width <> width Then v.Width = width
