@@ -1521,7 +1521,7 @@ Public Class Com
             Case "JPY" : sMon = "JAPANESE YEN" : If (uMon <> 1) Then sMon &= "S"
             Case "MXN" : sMon = "PESO" : If (uMon <> 1) Then sMon &= "S"
             Case "USD" : sMon = "AMERICAN DOLLAR" : If (uMon <> 1) Then sMon &= "S"
-            Case Else : sMon = sMon.ToUpper()
+            Case Else : sMon = sMoney.ToUpper()
          End Select
 
          ' Cents are truncated, not rounded, so "10.999" gives 99/100. The currency code is
@@ -1758,7 +1758,7 @@ Public Class Com
                   sMon = "DÓLARES AMERICANOS"
                End If
             Case Else
-               sMon = sMon.ToUpper()
+               sMon = sMoney.ToUpper()
          End Select
 
          ' Cents are truncated, not rounded, so "10.999" gives 99/100. The currency code is

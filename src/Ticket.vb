@@ -353,14 +353,14 @@ Public Class Ticket
             ' An empty or non-existent logo path is skipped without error.
             If Config.Logo <> "" Then
                 If System.IO.File.Exists(Config.Logo) Then
-                    Dim image As Image = Nothing
+                    ' The image is drawn while its stream is still open, as it needs it.
                     Using byteImg As New System.IO.MemoryStream(System.IO.File.ReadAllBytes(Config.Logo))
-                        image = Image.FromStream(byteImg)
+                        Using image As Image = Image.FromStream(byteImg)
+                            If image IsNot Nothing Then
+                                printer.DrawImage(image, 1000, 1000)
+                            End If
+                        End Using
                     End Using
-
-                    If image IsNot Nothing Then
-                        printer.DrawImage(image, 1000, 1000)
-                    End If
                 End If
             End If
 
@@ -372,10 +372,11 @@ Public Class Ticket
             ' CBBText stays "" when the invoice has no stamp, so the QR is drawn only for stamped
             ' invoices.
             If CBBText <> "" Then
-                Dim imgCBB As Image = BarcodeImage(CBBText)
-                If imgCBB IsNot Nothing Then
-                    printer.DrawImage(imgCBB, 2000, 2000)
-                End If
+                Using imgCBB As Image = BarcodeImage(CBBText)
+                    If imgCBB IsNot Nothing Then
+                        printer.DrawImage(imgCBB, 2000, 2000)
+                    End If
+                End Using
             End If
 
 

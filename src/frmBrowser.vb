@@ -99,10 +99,14 @@ Public Class frmBrowser
                     .ImageKey = "Folder"
                     .SelectedImageKey = "Folder"
                     ' A placeholder child is added only when the folder has subfolders or matching
-                    ' files, so the expand arrow shows without reading deeper levels yet.
-                    If d.GetDirectories().Length > 0 OrElse d.GetFiles(SearchPattern).Length > 0 Then
-                        .Nodes.Add("*Empty*")
-                    End If
+                    ' files, so the expand arrow shows without reading deeper levels yet. A folder
+                    ' that can't be read is listed without one.
+                    Try
+                        If d.GetDirectories().Length > 0 OrElse d.GetFiles(SearchPattern).Length > 0 Then
+                            .Nodes.Add("*Empty*")
+                        End If
+                    Catch ex As UnauthorizedAccessException
+                    End Try
                 End With
                 e.Node.Nodes.Add(dChild)
             Next

@@ -183,6 +183,7 @@ Public Class frmMain
       Dim result As wsConexionRemota.RespuestaReporteCR = conexionRemota.ObtenerComprobantes(cred, fechaInicio, fechaFinal, 1)
 
       If Not result.OperacionExitosa Then Throw New Exception(result.ErrorGeneral)
+      conexionRemota.Close()
 
       Dim numeroComprobantes As Integer = result.TotalComprobantesPeriodo
       If numeroComprobantes > 0 Then
@@ -218,6 +219,7 @@ Public Class frmMain
               Next
             End If
           End If
+          conexionRemota.Close()
         Next
         ' Los lee e importa
         files = dirInfo.GetFiles("*.xml", SearchOption.TopDirectoryOnly)
@@ -376,7 +378,7 @@ Public Class frmMain
         tpXML.Selected = True
         btnPrint.Enabled = True
       Else
-        btnPrint.Enabled = False
+        grid_RowCheckStateChanged(Me, Nothing)
       End If
     Else
       btnPrint.Enabled = False
@@ -391,17 +393,18 @@ Public Class frmMain
           tpXML.Selected = True
           btnPrint.Enabled = True
         Else
-          btnPrint.Enabled = False
+          grid_RowCheckStateChanged(Me, Nothing)
         End If
       Else
-        btnPrint.Enabled = False
+        grid_RowCheckStateChanged(Me, Nothing)
       End If
     End If
   End Sub
 
   Private Sub grid_RowCheckStateChanged(sender As Object, e As RowCheckStateChangeEventArgs) _
     Handles grid.RowCheckStateChanged
-    ' FillGrid calls this with e = Nothing, so it must not use e.
+    ' FillGrid and the grid's key and double-click handlers call this with e = Nothing, so it must
+    ' not use e.
     Dim rows() As GridEXRow = grid.GetCheckedRows
     If rows.Length > 0 Then
       ' Habilita btnPrint

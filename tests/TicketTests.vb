@@ -70,6 +70,8 @@ Public Class TicketTests
                     GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(records, {New DataGridViewCellEventArgs(0, row)})
                 Next
                 Assert.True(frm.btnPrint.Enabled)
+                GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(records, {New KeyEventArgs(Keys.Down)})
+                Assert.True(frm.btnPrint.Enabled)
                 frm.btnPrint.PerformClick()
             End Sub)
         Dim pages As String() = Directory.GetFiles(spool, "*.png")
