@@ -25,8 +25,7 @@ Public Class Com
    Public Const XSLT_TFD11 As String = "TimbreFiscalDigitalv11.xslt"
 
    ''' <summary>
-   ''' List2DataTable compares against its own literal of this value, not against this property.
-   ''' Changing NULLDATE here does not change that conversion.
+   ''' List2DataTable stores this date, like Date.MinValue, as DBNull.
    ''' </summary>
    Public Shared Property NULLDATE As Date = New Date(1900, 1, 1, 0, 0, 0)
    Public Const NAMESPACE_TIMBREFISCALDIGITAL_11 As String = "http://www.sat.gob.mx/TimbreFiscalDigital"
@@ -286,7 +285,7 @@ Public Class Com
             With .AlternatingRowFormatStyle
                .Alpha = -1
                .Appearance = Global.Janus.Windows.GridEX.Appearance.Flat
-               .BackColor = Color.FromArgb(CType(CType(237, Byte), Integer), CType(CType(242, Byte), Integer), CType(CType(246, Byte), Integer))
+               .BackColor = Color.FromArgb(237, 242, 246)
                .BackColorAlphaMode = Global.Janus.Windows.GridEX.AlphaMode.Default
                .BackColorGradient = System.Drawing.Color.Empty
                .BackgroundGradientMode = Global.Janus.Windows.GridEX.BackgroundGradientMode.None
@@ -393,9 +392,9 @@ Public Class Com
                .ControlColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Control)
                .ControlTextColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ControlText)
                .HoverBaseColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
-               .HoverBlend = CType(0.667!, Single)
+               .HoverBlend = 0.667!
                .HoverBlendColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window)
-               .HoverSelectedBlend = CType(0.5!, Single)
+               .HoverSelectedBlend = 0.5!
                .ScrollBarColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ScrollBar)
                .WindowColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window)
                .WindowTextColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.WindowText)
@@ -408,7 +407,7 @@ Public Class Com
             .DefaultAlphaLevel = -1
             .DefaultAlphaMode = Global.Janus.Windows.GridEX.AlphaMode.GlassPaneOver
             .DefaultBackColorAlphaMode = Global.Janus.Windows.GridEX.AlphaMode.Default
-            .DefaultBlend = CType(0.0!, Single)
+            .DefaultBlend = 0.0!
             ' Filter-row cells match with Contains unless the user picks another condition.
             .DefaultFilterRowComparison = Global.Janus.Windows.GridEX.FilterConditionOperator.Contains
             .DefaultForeColorAlphaMode = Global.Janus.Windows.GridEX.AlphaMode.Default
@@ -422,9 +421,9 @@ Public Class Com
                .ControlColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Control)
                .ControlTextColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ControlText)
                .HoverBaseColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Highlight)
-               .HoverBlend = CType(0.667!, Single)
+               .HoverBlend = 0.667!
                .HoverBlendColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window)
-               .HoverSelectedBlend = CType(0.5!, Single)
+               .HoverSelectedBlend = 0.5!
                .ScrollBarColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ScrollBar)
                .WindowColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Window)
                .WindowTextColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.WindowText)
@@ -502,7 +501,7 @@ Public Class Com
                .TextAlignment = Global.Janus.Windows.GridEX.TextAlignment.Empty
             End With
             .FocusStyle = Global.Janus.Windows.GridEX.FocusStyle.Solid
-            .Font = New System.Drawing.Font("Tahoma", fontSize, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+            .Font = New System.Drawing.Font("Tahoma", fontSize, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0)
             .FrozenColumns = 0
             .GridLineColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ControlDark)
             .GridLines = Global.Janus.Windows.GridEX.GridLines.Both
@@ -623,7 +622,7 @@ Public Class Com
                .Appearance = Global.Janus.Windows.GridEX.Appearance.FlatBorderless
                .BackColor = headerBackColor
                .BackColorAlphaMode = Global.Janus.Windows.GridEX.AlphaMode.Default
-               .BackColorGradient = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
+               .BackColorGradient = System.Drawing.Color.FromArgb(240, 240, 240)
                .BackgroundGradientMode = Global.Janus.Windows.GridEX.BackgroundGradientMode.None
                .BackgroundImage = Nothing
                .BackgroundImageDrawMode = Global.Janus.Windows.GridEX.BackgroundImageDrawMode.Tile
@@ -1059,18 +1058,17 @@ Public Class Com
    End Function
 
    ''' <summary>
-   ''' Nothing gives New Date(0), which is DateTime.MinValue. CDate2YYYYMMDD and List2DataTable
-   ''' treat that value as no date.
+   ''' Nothing gives Date.MinValue. CDate2YYYYMMDD and List2DataTable treat that value as no date.
    ''' </summary>
    Public Shared Function CDate2(obj As Object) As Date
-      If (obj Is Nothing) Then Return New Date(0)
+      If (obj Is Nothing) Then Return Date.MinValue
       Return CDate(obj)
    End Function
 
    Public Shared Function CDate2YYYYMMDD(obj As Date) As String
-      ' DateTime.MinValue means no date and gives an empty string. Other values give eight digits,
-      ' year first.
-      If (obj = New Date(0)) Then Return String.Empty
+      ' Date.MinValue means no date and gives an empty string. Other values give eight digits, year
+      ' first.
+      If (obj = Date.MinValue) Then Return String.Empty
       Return obj.ToString("yyyyMMdd")
    End Function
 
@@ -1112,7 +1110,6 @@ Public Class Com
    ''' halves to even, so 2.5 gives 2 and 3.5 gives 4.
    ''' </summary>
    Public Shared Function CInt2(obj As Object, Optional retOnErr As Integer = 0) As Integer
-      If (obj Is Nothing) Then Return retOnErr
       If (obj Is Nothing) Then Return retOnErr
       Return CInt(obj)
    End Function
@@ -1484,17 +1481,17 @@ Public Class Com
          For i As Integer = 0 To 5
             If (oArrNum(i) = 0) Then Continue For
 
-            ' Here iUni holds the hundreds digit, iTen the tens digit and iCen the units digit, so
-            ' 345 gives 3, 4 and 5. iNum keeps the last two digits, 45.
-            Dim iUni As Integer = oArrNum(i) \ 100
-            Dim iTen As Integer = (oArrNum(i) - (iUni * 100)) \ 10
-            Dim iCen As Integer = oArrNum(i) - (iUni * 100) - (iTen * 10)
+            ' These are the hundreds, tens and units digits of the group, so 345 gives 3, 4 and 5.
+            ' iNum keeps the last two digits, 45.
+            Dim iCen As Integer = oArrNum(i) \ 100
+            Dim iDec As Integer = (oArrNum(i) - (iCen * 100)) \ 10
+            Dim iUni As Integer = oArrNum(i) - (iCen * 100) - (iDec * 10)
             Dim iNum As Integer = (oArrNum(i) Mod 100)
 
             Dim sTmp As String = ""
 
-            If iUni <> 0 Then
-               sTmp &= arrCen(iUni)
+            If iCen <> 0 Then
+               sTmp &= arrCen(iCen)
                ' AND is added only when the group has tens or units. 105 gives ONE HUNDRED AND
                ' FIVE, while 300 gives THREE HUNDRED.
                If iNum <> 0 Then sTmp &= "AND "
@@ -1504,7 +1501,7 @@ Public Class Com
             If iNum <= 19 Then
                sTmp &= arrMenor(iNum)
             ElseIf iNum > 19 Then
-               sTmp &= arrDec(iTen) & arrMenor(iCen)
+               sTmp &= arrDec(iDec) & arrMenor(iUni)
             End If
             sTmp &= arrGru(i)
 
@@ -1837,9 +1834,8 @@ Public Class Com
                dr(fi.Name) = infoT.GetValue(item, Nothing)
 
                If fi.PropertyType.Name = "DateTime" Then
-                  ' Both NULLDATE's value and DateTime.MinValue mean no date and are stored as
-                  ' DBNull.
-                  If CDate2(infoT.GetValue(item, Nothing)) = New Date(1900, 1, 1, 0, 0, 0) OrElse CDate2(infoT.GetValue(item, Nothing)) = New Date(1, 1, 1, 0, 0, 0) Then
+                  ' Both NULLDATE and Date.MinValue mean no date and are stored as DBNull.
+                  If CDate2(infoT.GetValue(item, Nothing)) = NULLDATE OrElse CDate2(infoT.GetValue(item, Nothing)) = Date.MinValue Then
                      dr(fi.Name) = System.DBNull.Value
                   End If
                End If
