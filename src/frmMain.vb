@@ -96,13 +96,9 @@ Public Class frmMain
       If dtpFechaInicio.Text = "" Then Throw New Exception("La fecha inicio está vacía")
       If dtpFechaFin.Text = "" Then Throw New Exception("La fecha final está vacía")
       Dim fechaInicio As DateTime = Com.CDate2(dtpFechaInicio.Text)
-      Dim fechaFinal As DateTime
-      Dim fechaFin As DateTime = Com.CDate2(dtpFechaFin.Text)
       ' The end date is pushed to 23:59:59 so that invoices issued at any time on the final day
       ' are included. For example, 15-03-2018 becomes 15-03-2018 23:59:59.
-      fechaFin = fechaFin.AddHours(23)
-      fechaFin = fechaFin.AddMinutes(59)
-      fechaFinal = fechaFin.AddSeconds(59)
+      Dim fechaFinal As DateTime = Com.CDate2(dtpFechaFin.Text).AddHours(23).AddMinutes(59).AddSeconds(59)
       If fechaFinal < fechaInicio Then Throw New Exception("La fecha final debe ser mayor o " & _
                                                           "igual a la fecha inicio.")
 
@@ -421,7 +417,6 @@ Public Class frmMain
       Using xmlDoc As New Chilkat.Xml
         With xmlDoc
           .LoadXmlFile(fileName)
-          Dim total As String = ""
 
           ' Revisa version
           If Com.CStr2(.GetAttrValue("Version"), "") <> "3.3" Then Return Nothing
@@ -430,8 +425,8 @@ Public Class frmMain
           ' row will be added to.
           Dim row As DataRow = dtArchivos.NewRow
 
-          Dim cfdimplemento As Chilkat.Xml = .FindChild("cfdi:Complemento")
-          Dim cfdi As Chilkat.Xml
+          Dim complemento As Chilkat.Xml = .FindChild("cfdi:Complemento")
+          Dim timbre As Chilkat.Xml
           Dim emisor As Chilkat.Xml
           Dim receptor As Chilkat.Xml
           Dim formaPagoDesc As String
@@ -440,11 +435,11 @@ Public Class frmMain
 
           ' Files without a Complemento holding a TimbreFiscalDigital are not stamped invoices, so
           ' they are skipped silently.
-          If Not cfdimplemento Is Nothing Then
-            cfdi = cfdimplemento.FindChild("tfd:TimbreFiscalDigital")
-            If Not cfdi Is Nothing Then
-              row("FechaTimbrado") = Com.CStr2(cfdi.GetAttrValue("FechaTimbrado"), "")
-              row("UUID") = Com.CStr2(cfdi.GetAttrValue("UUID"), "")
+          If Not complemento Is Nothing Then
+            timbre = complemento.FindChild("tfd:TimbreFiscalDigital")
+            If Not timbre Is Nothing Then
+              row("FechaTimbrado") = Com.CStr2(timbre.GetAttrValue("FechaTimbrado"), "")
+              row("UUID") = Com.CStr2(timbre.GetAttrValue("UUID"), "")
             Else
               Return Nothing
             End If
@@ -474,8 +469,7 @@ Public Class frmMain
           row("Folio") = Com.CStr2(.GetAttrValue("Folio"), "")
           row("SubTotal") = Com.CDec2(.GetAttrValue("SubTotal"), 0D)
           row("Descuento") = Com.CDec2(.GetAttrValue("Descuento"), 0D)
-          total = CStr(Com.CDec2(.GetAttrValue("Total"), 0D))
-          row("Total") = total
+          row("Total") = Com.CDec2(.GetAttrValue("Total"), 0D)
           row("Moneda") = Com.CStr2(.GetAttrValue("Moneda"), "")
           row("TipoCambio") = Com.CStr2(.GetAttrValue("TipoCambio"), "")
           formaPagoDesc = Com.CStr2(.GetAttrValue("FormaPago"), "")
