@@ -49,7 +49,7 @@ Public Class Ticket
             Dim cadenaOriginalTFD As String = ""
 
             Dim xslt As New System.Xml.Xsl.XslCompiledTransform()
-            Dim sFile As String = XsltPath & "TimbreFiscalDigitalv11.xslt"
+            Dim sFile As String = XsltPath & XSLT_TFD11
             If Not System.IO.File.Exists(sFile) Then Throw New Exception("Archivo " & sFile & " no encontrado")
             xslt.Load(sFile)
             Using memStream As New IO.MemoryStream()
@@ -58,8 +58,8 @@ Public Class Ticket
                 ' The transform leaves the stream at its end, so it is rewound here. Without that,
                 ' ReadToEnd would return an empty string.
                 memStream.Position = 0
-                Using xmlReader As New IO.StreamReader(memStream, System.Text.Encoding.UTF8)
-                    cadenaOriginalTFD = xmlReader.ReadToEnd()
+                Using reader As New IO.StreamReader(memStream, System.Text.Encoding.UTF8)
+                    cadenaOriginalTFD = reader.ReadToEnd()
                 End Using
             End Using
 
@@ -298,9 +298,7 @@ Public Class Ticket
                                 TicketLines.Add("CADENA ORIGINAL DEL COMPLEMENTO")
                                 TicketLines.Add("DE CERTIFICACIÓN DIGITAL DEL SAT:")
 
-                                Dim cadOrgTFD As String = nodeTFD.GetXml()
-                                Dim cadOrgTFDMeta As String = GetCadOrgTFD(cadOrgTFD)
-                                lstSello = SplitStringBy40(cadOrgTFDMeta)
+                                lstSello = SplitStringBy40(GetCadOrgTFD(nodeTFD.GetXml()))
                                 For i As Integer = 0 To lstSello.Count - 1
                                     TicketLines.Add(lstSello(i))
                                 Next
@@ -321,7 +319,7 @@ Public Class Ticket
 
                                 ' CBB
                                 CBBText = String.Format("{0}?&Id={1}&re={2}&rr={3}&tt={4}&fe={5}",
-                                     "https://verificacfdi.facturaelectronica.sat.gob.mx/default.aspx",
+                                     CBB_URL,
                                      CStr2(nodeTFD.GetAttrValue("UUID"), ""),
                                      rfcEmisor,
                                      rfcReceptor,
