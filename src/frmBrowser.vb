@@ -82,8 +82,6 @@ Public Class frmBrowser
     End Sub
 
     Private Sub tv_BeforeExpand(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles tv.BeforeExpand
-        ' Stays True so that the second Case of the icon Select below matches UseFileIcons = True.
-        Dim fDirLookOkay As Boolean = True
         Try
             ' Drops the "*Empty*" placeholder, so each expansion rebuilds the children from disk.
             e.Node.Nodes.Clear()
@@ -122,7 +120,7 @@ Public Class frmBrowser
                         Case False
                             .ImageKey = "File"
                             .SelectedImageKey = "File"
-                        Case fDirLookOkay
+                        Case True
                             ' Icons are cached by extension, so the first ".pdf" file found
                             ' supplies the icon for every later ".pdf".
                             If Not imageList1.Images.ContainsKey(f.Extension) Then
@@ -239,15 +237,15 @@ Public Class frmBrowser
         ' Known-folder id for Downloads, with no flags and IntPtr.Zero as the token for the
         ' current user.
         SHGetKnownFolderPath(New Guid("374DE290-123F-4565-9164-39C4925E467B"), 0, IntPtr.Zero, sbDownloads)
-        Dim strTempFolderPath As String = sbDownloads.ToString()
+        Dim downloadsPath As String = sbDownloads.ToString()
         ' This label stays "Downloads" in both languages.
         Dim nDownloads As New TreeNode("Downloads")
         With nDownloads
-            .Tag = strTempFolderPath
+            .Tag = downloadsPath
             .ImageKey = "Folder"
             .SelectedImageKey = "Folder"
 
-            Dim nDir2 As DirectoryInfo = New DirectoryInfo(strTempFolderPath)
+            Dim nDir2 As DirectoryInfo = New DirectoryInfo(downloadsPath)
             If nDir2.GetDirectories().Length > 0 OrElse nDir2.GetFiles(SearchPattern).Length > 0 Then
                 .Nodes.Add("*Empty*")
             End If
