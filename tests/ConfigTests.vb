@@ -1,6 +1,6 @@
 Imports CFDI33MiniPrinter
 
-''' <summary>Job 8: the Config window.</summary>
+''' <summary>The Config window.</summary>
 <Collection("UI")>
 Public Class ConfigTests
     Implements IDisposable

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Xml
 Imports CFDI33MiniPrinter
 
-''' <summary>Job 5: Exportar excel.</summary>
+''' <summary>Exportar excel.</summary>
 <Collection("UI")>
 Public Class ExportTests
     Implements IDisposable

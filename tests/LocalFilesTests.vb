@@ -2,7 +2,7 @@ Imports System.IO
 Imports CFDI33MiniPrinter
 Imports Janus.Windows.GridEX
 
-''' <summary>Jobs 2, 3 and 4: local files, the XML view, and grouping and filtering.</summary>
+''' <summary>Local files, the XML view, and grouping and filtering.</summary>
 <Collection("UI")>
 Public Class LocalFilesTests
     Implements IDisposable

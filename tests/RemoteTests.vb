@@ -2,7 +2,7 @@ Imports System.IO
 Imports CFDI33MiniPrinter
 
 ''' <summary>
-''' Job 9: Conexion remota, against the ConexionRemota stand-in that .ci/run starts with
+''' Conexion remota, against the ConexionRemota stand-in that .ci/run starts with
 ''' stubs/ConexionRemota/setup.sh on ~/ConexionRemota, for these credentials.
 ''' </summary>
 <Collection("UI")>

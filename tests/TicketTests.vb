@@ -2,7 +2,7 @@ Imports System.IO
 Imports CFDI33MiniPrinter
 Imports ZXing
 
-''' <summary>Jobs 6 and 7: printing and previewing the ticket, and the ticket's contents.</summary>
+''' <summary>Printing and previewing the ticket, and the ticket's contents.</summary>
 <Collection("UI")>
 Public Class TicketTests
     Implements IDisposable
